@@ -1,0 +1,29 @@
+Imports System.Windows.Forms
+Imports SigrecMobile.SWMobileService
+
+
+Partial Module _Jobs
+    Public serviceRemote As ServiceApplication = New ServiceApplication()
+    Public WithEvents daemon As New Timer
+    Public WithEvents updateJob As New Timer
+    Dim ticks As Integer = 0
+
+    Dim srvSync As New ServiceSincronizacion
+
+    Sub New()
+        AddHandler updateJob.Tick, AddressOf Update_Tick
+    End Sub
+
+    Private Sub Daemon_Tick(ByVal sender As System.Object, ByVal e As EventArgs) Handles daemon.Tick
+        daemon.Interval = 20000
+    End Sub
+
+    Public Sub SincronizarTerceros(ByVal l() As VmtnPersonsViewSDO)
+        Try
+            srvSync.sincronizarTerceros(l)
+        Catch ex As Exception
+            Excepciones.Show("Sincronizacion.Proceso: " & ex.Message, 0, MessageBoxIcon.Information)
+        End Try
+    End Sub
+
+End Module
