@@ -29,7 +29,7 @@ Module Excepciones
         If message.IndexOf("An error message cannot be displayed") >= 0 Then
             Return
         End If
-        Windows.Forms.MessageBox.Show(GetMessage(message), "Alerta", buttons, icon, 0)
+        Windows.Forms.MessageBox.Show(GetMessage(message), "Alerta", CType(buttons, MessageBoxButtons), icon, MessageBoxDefaultButton.Button1)
     End Sub
     Public Sub InitExcepciones()
         HTExc.Clear()

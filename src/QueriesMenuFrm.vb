@@ -81,7 +81,7 @@ Public Class QueriesMenuFrm
         BtnQueryLpn = New ImageButton(sbutton, location, "LPN", True, font, _
             My.Resources.Resources.Stock_Enabled, My.Resources.Resources.Stock_Disabled)
         BtnQueryLpn.Tag = count + 1
-        Me.Controls().Add(BtnQueryItem)
+        Me.Controls().Add(BtnQueryLpn)
         BtnQueryLpn.Parent = Me
         count += 1
 

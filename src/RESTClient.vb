@@ -85,6 +85,15 @@ Public Class RESTClient
         End Try
     End Function
 
+    Public Function GetRepositoryURL(ByVal AppVersion As String) As String
+        Try
+            Return WebService.getRepositoryURL(AppVersion)
+        Catch ex As Exception
+            Debug.WriteLine("Excepcion en 'RESTClient.GetRepositoryURL'" & vbCrLf & ex.Message)
+            Throw ex
+        End Try
+    End Function
+
     Public Sub Logout(ByVal Username As String, ByVal BranchId As Long, ByVal TerminalUid As String, ByVal AppVersion As String)
         Try
             WebService.logout(Username, BranchId, TerminalUid, AppVersion)

@@ -10,11 +10,11 @@ Public Class ServiceRemote
     Private RESTClient As New RESTClient
 
     ''' <summary>
-    ''' Always returns Nothing.
+    ''' The URL of the update folder, as the service gives it for this version.
     ''' </summary>
     Public Function getRepositoryURL(appVersion As String) As String
         Try
-            Return Nothing
+            Return Me.RESTClient.GetRepositoryURL(appVersion)
         Catch ex As Exception
             Debug.WriteLine("Exception on 'ServiceMobile.getRepositoryURL'" & vbCrLf & ex.Message)
             Throw ex
@@ -103,6 +103,7 @@ Public Class ServiceRemote
             ' the login call.
             DateString = loginDate.ToString("MM-dd-yyyy")
             TimeString = loginDate.ToString("HH:mm:ss")
+            Device.fecha = loginDate
             Return True
         Catch ex As Exception
             Debug.WriteLine("Exception on 'ServiceMobile.Authenticate'" & vbCrLf & ex.Message)

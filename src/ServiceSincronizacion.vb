@@ -59,6 +59,7 @@ Public Class ServiceSincronizacion
         Do
             Try
                 numIntentos += 1
+                Return Me.RESTClient.CreateRecord(cedula, idSucursal, _Definitions.ctx.TscUser.UsrName)
             Catch ex As Exception
                 If numIntentos >= _Definitions.WSAttempts Or ex.Message.IndexOf("WebException") < 0 Then
                     Throw ex

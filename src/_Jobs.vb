@@ -18,6 +18,20 @@ Partial Module _Jobs
         daemon.Interval = 20000
     End Sub
 
+    ''' <summary>
+    ''' Checks the repository for an update every 20 s. A pending one brings up UpdateFrm once a user
+    ''' has signed in; the screen is created once and not opened again by later ticks.
+    ''' </summary>
+    Private Sub Update_Tick(ByVal sender As System.Object, ByVal e As EventArgs)
+        updateJob.Interval = 20000
+        serviceRemote.ConsultarActualizaciones()
+        If actualizacion IsNot Nothing AndAlso actualizacion.estado = _Update.TipoUpdate.Pendiente AndAlso ctx.TscUser IsNot Nothing AndAlso _UpdateFrm Is Nothing Then
+            _UpdateFrm = New UpdateFrm()
+            _UpdateFrm.Show()
+            _UpdateFrm.Initialize()
+        End If
+    End Sub
+
     Public Sub SincronizarTerceros(ByVal l() As VmtnPersonsViewSDO)
         Try
             srvSync.sincronizarTerceros(l)

@@ -22,9 +22,9 @@ Namespace SWMobileService
         
         Public Sub New()
             MyBase.New
-            ' This is the default endpoint for every call on this instance. Callers can assign Url
-            ' before calling to target another server.
-            Me.Url = "https://api-iis.example/AcsControlServices/WebService.asmx"
+            ' The config file's WebServiceUrl setting, else this default, is the endpoint for every
+            ' call on this instance. Callers can assign Url before calling to target another server.
+            Me.Url = If(System.Configuration.ConfigurationManager.AppSettings("WebServiceUrl"), "https://api-iis.example/AcsControlServices/WebService.asmx")
         End Sub
         
         ''' <summary>
