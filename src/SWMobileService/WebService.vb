@@ -20,11 +20,15 @@ Namespace SWMobileService
     Public Class WebService
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
         
+        ' The config file's WebServiceUrl setting, read before the first instance: under Mono, the
+        ' base constructor replaces the configuration system with the web one.
+        Private Shared ReadOnly ConfiguredUrl As String = System.Configuration.ConfigurationManager.AppSettings("WebServiceUrl")
+
         Public Sub New()
             MyBase.New
-            ' The config file's WebServiceUrl setting, else this default, is the endpoint for every
-            ' call on this instance. Callers can assign Url before calling to target another server.
-            Me.Url = If(System.Configuration.ConfigurationManager.AppSettings("WebServiceUrl"), "https://api-iis.example/AcsControlServices/WebService.asmx")
+            ' The configured address, else this default, is the endpoint for every call on this
+            ' instance. Callers can assign Url before calling to target another server.
+            Me.Url = If(ConfiguredUrl, "https://api-iis.example/AcsControlServices/WebService.asmx")
         End Sub
         
         ''' <summary>
