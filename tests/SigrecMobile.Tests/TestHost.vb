@@ -116,10 +116,8 @@ Module TestHost
     ''' Signs in through the sign-in screen as the program does, creating it the first time.
     ''' </summary>
     Public Sub SignIn(ByVal user As String, ByVal password As String)
-        If _IndexFrm Is Nothing Then
-            _IndexFrm = New IndexFrm()
-            _IndexFrm.Show()
-        End If
+        If _IndexFrm Is Nothing Then _IndexFrm = New IndexFrm()
+        _IndexFrm.Show()
         _IndexFrm.TxtUser.Text = user
         _IndexFrm.TxtPassword.Text = password
         _IndexFrm.CmbCity.SelectedIndex = 0

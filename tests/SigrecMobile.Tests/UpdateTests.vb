@@ -1,0 +1,72 @@
+Imports System.Net
+
+''' <summary>
+''' The update job: the repository on the stand-in service, FileInfo.txt, the download and the
+''' update screen.
+''' </summary>
+Public Class UpdateTests
+    Public Sub New()
+        TestHost.Start()
+        _Update.Url = ""
+        _Definitions.UseProxy = False
+    End Sub
+
+    <Fact>
+    Public Sub ANewerVersionIsPendingAndTheProgramsOwnIsInstalled()
+        _Jobs.serviceRemote.ConsultarActualizaciones()
+        Assert.Equal("http://127.0.0.1:" & TestHost.Port & "/AcsControlServices/update/", _Update.Url)
+        Assert.Equal(_Update.TipoUpdate.Pendiente, actualizacion.estado)
+        Assert.Equal("Sigrec.CAB", actualizacion.nombre)
+        Assert.Equal("9.0.0.0", actualizacion.atributos)
+        Assert.Equal(3000, actualizacion.size)
+
+        Dim folder As String = Directory.CreateDirectory(Path.Combine(ProgramFolder, "same-version")).FullName
+        File.WriteAllText(Path.Combine(folder, "FileInfo.txt"), "Sigrec.CAB;" & _Update.cabVersion & ";\Temp\;3000")
+        _Update.Url = New Uri(folder & "/").AbsoluteUri
+        _Jobs.serviceRemote.ConsultarActualizaciones()
+        Assert.Equal(_Update.TipoUpdate.Instalado, actualizacion.estado)
+    End Sub
+
+    <Fact>
+    Public Sub UpdateFileDownloadsThePackageWholeIntoItsPath()
+        _Jobs.serviceRemote.ConsultarActualizaciones()
+        File.Delete("/Temp/Sigrec.CAB")
+        _Update.updateFile(actualizacion, New ProgressBar(), New Label())
+        Assert.Equal(File.ReadAllBytes(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "update", "Sigrec.CAB")), File.ReadAllBytes("/Temp/Sigrec.CAB"))
+    End Sub
+
+    ''' <summary>
+    ''' A repository on a name this machine can't resolve: without the proxy the name fails, with it
+    ''' the request goes to WebProxy, here a closed port. (Mono never proxies a loopback address.)
+    ''' </summary>
+    <Fact>
+    Public Sub WithUseProxyTheCheckGoesThroughWebProxy()
+        _Update.Url = "http://repositorio.example/AcsControlServices/update/"
+        _Definitions.WebProxy = New WebProxy("127.0.0.1", 9)
+        Assert.Equal(WebExceptionStatus.NameResolutionFailure, Assert.ThrowsAny(Of WebException)(Function() _Update.GetInfoUpdateFtp()).Status)
+        _Definitions.UseProxy = True
+        Try
+            Assert.Equal(WebExceptionStatus.ConnectFailure, Assert.ThrowsAny(Of WebException)(Function() _Update.GetInfoUpdateFtp()).Status)
+        Finally
+            _Definitions.UseProxy = False
+            _Update.Url = ""
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheJobBringsUpTheUpdateScreenOnceAUserHasSignedIn()
+        OnUi(Sub()
+                 SignIn("guardia", "1234")
+                 _UpdateFrm = Nothing
+                 _Jobs.updateJob.Interval = 50
+                 Pump(1000)
+                 Dim screen As UpdateFrm = _UpdateFrm
+                 Assert.NotNull(screen)
+                 Assert.True(screen.Visible)
+                 Assert.Equal("Hay 1 actualizacion disponible", screen.LblInfo.Text)
+                 _Jobs.updateJob.Interval = 50
+                 Pump(500)
+                 Assert.Same(screen, _UpdateFrm)
+             End Sub)
+    End Sub
+End Class
