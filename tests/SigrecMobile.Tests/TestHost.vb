@@ -125,11 +125,12 @@ Module TestHost
     End Sub
 
     ''' <summary>
-    ''' Lets the screen thread handle what is waiting for it, as the program's loop would.
+    ''' Lets the screen thread handle what is waiting for it, as the program's loop would, until the
+    ''' condition holds or the time is up.
     ''' </summary>
-    Public Sub Pump(Optional ByVal milliseconds As Integer = 300)
+    Public Sub PumpUntil(ByVal condition As Func(Of Boolean), ByVal milliseconds As Integer)
         Dim until As DateTime = DateTime.Now.AddMilliseconds(milliseconds)
-        While DateTime.Now < until
+        While DateTime.Now < until AndAlso Not condition()
             Application.DoEvents()
             Thread.Sleep(20)
         End While

@@ -59,13 +59,13 @@ Public Class UpdateTests
                  SignIn("guardia", "1234")
                  _UpdateFrm = Nothing
                  _Jobs.updateJob.Interval = 50
-                 Pump(1000)
+                 PumpUntil(Function() _UpdateFrm IsNot Nothing AndAlso _UpdateFrm.LblInfo.Text.StartsWith("Hay"), 15000)
                  Dim screen As UpdateFrm = _UpdateFrm
                  Assert.NotNull(screen)
                  Assert.True(screen.Visible)
                  Assert.Equal("Hay 1 actualizacion disponible", screen.LblInfo.Text)
                  _Jobs.updateJob.Interval = 50
-                 Pump(500)
+                 PumpUntil(Function() False, 500)
                  Assert.Same(screen, _UpdateFrm)
              End Sub)
     End Sub
