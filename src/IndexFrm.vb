@@ -151,11 +151,20 @@ Public Class IndexFrm
 
 #Region "Manejadores"
     ''' <summary>
-    ''' KeyPreview is on: Up and Down move between the fields, Enter in the password signs in.
+    ''' KeyPreview is on: Up and Down move between the fields.
     ''' </summary>
     Private Sub IndexFrm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
         _Jobs.serviceRemote.SelectNextControlFocusable(Me, Controls, openControl, e)
-        If e.KeyCode = Keys.Enter AndAlso TxtPassword.Focused Then Login_Action()
+    End Sub
+
+    ''' <summary>
+    ''' Enter in the password signs in at KeyUp, as the other screens act on Enter, so the same key's
+    ''' KeyUp doesn't reach the menu that opens.
+    ''' </summary>
+    Private Sub TxtPassword_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtPassword.KeyUp
+        If e.KeyCode = Keys.Enter Then
+            Login_Action()
+        End If
     End Sub
 #End Region
 

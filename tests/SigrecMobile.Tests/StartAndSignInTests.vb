@@ -66,7 +66,7 @@ Public Class StartAndSignInTests
                  Assert.Equal("Usuario no autorizado!", alert())
                  Assert.True(_IndexFrm.Visible)
 
-                 SignIn("guardia", "1234")
+                 SignIn("guardia", "1234", withEnter:=True)
                  Assert.Equal("guardia", ctx.TscUser.UsrName)
                  Assert.Equal("Bogota", ctx.TmtCities.CIT_NAME)
                  Assert.Equal(10L, ctx.TmtBranches.BRC_ID)

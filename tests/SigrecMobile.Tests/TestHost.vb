@@ -113,15 +113,20 @@ Module TestHost
     End Sub
 
     ''' <summary>
-    ''' Signs in through the sign-in screen as the program does, creating it the first time.
+    ''' Signs in through the sign-in screen as the program does, creating it the first time: by the
+    ''' menu item, or by Enter in the password.
     ''' </summary>
-    Public Sub SignIn(ByVal user As String, ByVal password As String)
+    Public Sub SignIn(ByVal user As String, ByVal password As String, Optional ByVal withEnter As Boolean = False)
         If _IndexFrm Is Nothing Then _IndexFrm = New IndexFrm()
         _IndexFrm.Show()
         _IndexFrm.TxtUser.Text = user
         _IndexFrm.TxtPassword.Text = password
         _IndexFrm.CmbCity.SelectedIndex = 0
-        _IndexFrm.MILogin.PerformClick()
+        If withEnter Then
+            Raise(_IndexFrm.TxtPassword, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+        Else
+            _IndexFrm.MILogin.PerformClick()
+        End If
     End Sub
 
     ''' <summary>
