@@ -18,7 +18,7 @@ Public Class UpdateTests
         Assert.Equal(_Update.TipoUpdate.Pendiente, actualizacion.estado)
         Assert.Equal("Sigrec.CAB", actualizacion.nombre)
         Assert.Equal("9.0.0.0", actualizacion.atributos)
-        Assert.Equal(3000, actualizacion.size)
+        Assert.Equal(New FileInfo(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "update", "Sigrec.CAB")).Length, CLng(actualizacion.size))
 
         Dim folder As String = Directory.CreateDirectory(Path.Combine(ProgramFolder, "same-version")).FullName
         File.WriteAllText(Path.Combine(folder, "FileInfo.txt"), "Sigrec.CAB;" & _Update.cabVersion & ";\Temp\;3000")
