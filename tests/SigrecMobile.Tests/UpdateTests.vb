@@ -5,6 +5,8 @@ Imports System.Net
 ''' update screen.
 ''' </summary>
 Public Class UpdateTests
+    Private Shared ReadOnly ServedPackage As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "update", "Sigrec.CAB")
+
     Public Sub New()
         TestHost.Start()
         _Update.Url = ""
@@ -18,7 +20,7 @@ Public Class UpdateTests
         Assert.Equal(_Update.TipoUpdate.Pendiente, actualizacion.estado)
         Assert.Equal("Sigrec.CAB", actualizacion.nombre)
         Assert.Equal("9.0.0.0", actualizacion.atributos)
-        Assert.Equal(New FileInfo(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "update", "Sigrec.CAB")).Length, CLng(actualizacion.size))
+        Assert.Equal(New FileInfo(ServedPackage).Length, CLng(actualizacion.size))
 
         Dim folder As String = Directory.CreateDirectory(Path.Combine(ProgramFolder, "same-version")).FullName
         File.WriteAllText(Path.Combine(folder, "FileInfo.txt"), "Sigrec.CAB;" & _Update.cabVersion & ";\Temp\;3000")
@@ -32,7 +34,7 @@ Public Class UpdateTests
         _Jobs.serviceRemote.ConsultarActualizaciones()
         File.Delete("/Temp/Sigrec.CAB")
         _Update.updateFile(actualizacion, New ProgressBar(), New Label())
-        Assert.Equal(File.ReadAllBytes(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "update", "Sigrec.CAB")), File.ReadAllBytes("/Temp/Sigrec.CAB"))
+        Assert.Equal(File.ReadAllBytes(ServedPackage), File.ReadAllBytes("/Temp/Sigrec.CAB"))
     End Sub
 
     ''' <summary>
