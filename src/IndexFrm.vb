@@ -11,6 +11,7 @@ Public Class IndexFrm
     ''' </summary>
     Private branches As Hashtable
     Private openControl As Boolean = False
+    Private enterDown As Boolean = False
 
 #Region "Métodos Generales"
 
@@ -157,12 +158,18 @@ Public Class IndexFrm
         _Jobs.serviceRemote.SelectNextControlFocusable(Me, Controls, openControl, e)
     End Sub
 
+    Private Sub TxtPassword_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtPassword.KeyDown
+        enterDown = (e.KeyCode = Keys.Enter)
+    End Sub
+
     ''' <summary>
     ''' Enter in the password signs in at KeyUp, as the other screens act on Enter, so the same key's
-    ''' KeyUp doesn't reach the menu that opens.
+    ''' KeyUp doesn't reach the menu that opens; only when the field had that Enter's KeyDown, so the
+    ''' KeyUp of the Enter that closed an alert doesn't sign in again.
     ''' </summary>
     Private Sub TxtPassword_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtPassword.KeyUp
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso enterDown Then
+            enterDown = False
             Login_Action()
         End If
     End Sub

@@ -52,19 +52,21 @@ Public Class StartAndSignInTests
     <Fact>
     Public Sub SignInStopsOnAnEmptyFieldOrWrongPasswordAndOpensTheMenuOtherwise()
         OnUi(Sub()
-                 Dim calls As Integer = ConnectionLogCount()
                  Dim alert = AnswerMessageBox(DialogResult.OK)
+                 SignIn("guardia", "mala", withEnter:=True)
+                 Assert.Equal("Usuario no autorizado!", alert())
+                 Assert.True(_IndexFrm.Visible)
+                 ' The KeyUp of the Enter that closed the alert signs in no more; the next alert is the empty user's.
+                 Dim calls As Integer = ConnectionLogCount()
+                 alert = AnswerMessageBox(DialogResult.OK)
+                 Raise(_IndexFrm.TxtPassword, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+                 Assert.Null(alert())
                  SignIn("", "1234")
                  Assert.Equal(Global.SigrecMobile.My.Resources.MobileLang.IndexFrmUserAlert, alert())
                  alert = AnswerMessageBox(DialogResult.OK)
                  SignIn("guardia", "")
                  Assert.Equal(Global.SigrecMobile.My.Resources.MobileLang.IndexFrmPasswordAlert, alert())
                  Assert.Equal(calls, ConnectionLogCount())
-
-                 alert = AnswerMessageBox(DialogResult.OK)
-                 SignIn("guardia", "mala")
-                 Assert.Equal("Usuario no autorizado!", alert())
-                 Assert.True(_IndexFrm.Visible)
 
                  SignIn("guardia", "1234", withEnter:=True)
                  Assert.Equal("guardia", ctx.TscUser.UsrName)

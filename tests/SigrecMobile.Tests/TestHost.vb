@@ -123,6 +123,7 @@ Module TestHost
         _IndexFrm.TxtPassword.Text = password
         _IndexFrm.CmbCity.SelectedIndex = 0
         If withEnter Then
+            Raise(_IndexFrm.TxtPassword, "OnKeyDown", New KeyEventArgs(Keys.Enter))
             Raise(_IndexFrm.TxtPassword, "OnKeyUp", New KeyEventArgs(Keys.Enter))
         Else
             _IndexFrm.MILogin.PerformClick()
