@@ -70,8 +70,10 @@ Public Class ImageButton
     Protected Overloads Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         Try
 
-            ' Created at the first paint from the client size at that time, then reused.
-            If _M_bmpOffscreen Is Nothing Then
+            ' Created at the first paint from the client size at that time, then reused until the
+            ' client size changes.
+            If _M_bmpOffscreen Is Nothing OrElse _M_bmpOffscreen.Size <> Me.ClientSize Then
+                If _M_bmpOffscreen IsNot Nothing Then _M_bmpOffscreen.Dispose()
                 _M_bmpOffscreen = New Bitmap(Me.ClientSize.Width, Me.ClientSize.Height)
             End If
 
@@ -93,6 +95,7 @@ Public Class ImageButton
                     rect.Location = New Point(rect.Location.X + 1, rect.Location.Y + 1)
                 End If
                 g.FillRectangle(brushBack, rect)
+                brushBack.Dispose()
 
                 Dim imageToPaint As Image
 
@@ -235,6 +238,7 @@ Public Class ImageButton
                     Else
                         g.DrawString(Me._Caption, Me.f, brushColor, (x + 1), (y + 1))
                     End If
+                    brushColor.Dispose()
 
                 End If
 
@@ -245,9 +249,9 @@ Public Class ImageButton
                 ' The black border needs both Border and focus. Otherwise a white rectangle is
                 ' drawn, so the edge is always painted.
                 If (Border = True And Focused = True) Then
-                    g.DrawRectangle(New Pen(Color.Black), rect)
+                    g.DrawRectangle(Pens.Black, rect)
                 Else
-                    g.DrawRectangle(New Pen(Color.White), rect)
+                    g.DrawRectangle(Pens.White, rect)
                 End If
 
                 ' Single copy to the screen. The base OnPaint then raises Paint, so handlers draw
@@ -281,13 +285,16 @@ Public Class ImageButton
     Protected Overloads Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
         _BPushed = True
         Invalidate()
+        MyBase.OnMouseDown(e)
     End Sub
 
     ''' <summary>
-    ''' Release only clears the flag. The raised look appears on the next repaint.
+    ''' Invalidate makes the raised look come back at once.
     ''' </summary>
     Protected Overloads Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
         _BPushed = False
+        Invalidate()
+        MyBase.OnMouseUp(e)
     End Sub
 
     ''' <summary>
@@ -328,11 +335,12 @@ Public Class ImageButton
 
 
     ''' <summary>
-    ''' Copies the image into a new Bitmap on every call to read pixel 0,0.
+    ''' Copies the image into a new Bitmap on every call to read pixel 0,0, and releases it.
     ''' </summary>
     Private Function BackgroundImageColor(ByVal _image As Image) As System.Drawing.Color
-        Dim bitImage As New Bitmap(_image)
-        Return bitImage.GetPixel(0, 0)
+        Using bitImage As New Bitmap(_image)
+            Return bitImage.GetPixel(0, 0)
+        End Using
     End Function
 
 #End Region

@@ -8,9 +8,10 @@ Public Class InputBoxFrm
         LblCurrentUser.Text = ctx.TscUser.UsrName
         LblTitle.Text = title
         LblText.Text = [text]
-        ' Seeded with the default so that closing through Cancel returns it unchanged; only OK or
-        ' Enter overwrite value.
+        ' Seeded with the default so that closing through Cancel returns it unchanged; OK or Enter
+        ' return the field, which starts with the default too.
         value = defaultValue
+        TxtInput.Text = defaultValue
         SetResources()
     End Sub
 

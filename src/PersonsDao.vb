@@ -15,17 +15,17 @@ Public Class PersonsDao
 			Dim sql As String = "SELECT * FROM TERCEROS"
 			Dim command As SqlCeCommand = New SqlCeCommand(sql, connection)
 			Dim list As List(Of TerceroBE) = New List(Of TerceroBE)
-			Dim reader As SqlCeDataReader = command.ExecuteReader()
+			Using reader As SqlCeDataReader = command.ExecuteReader()
 
-			While reader.Read()
+				While reader.Read()
 
-				' CStr throws on DBNull, so one row with a null IDENTIFICACION, NOMBRE or TIPO
-				' aborts the whole list.
-				list.Add(New TerceroBE(CInt(reader("ID_TERCERO")), CStr(reader("IDENTIFICACION")), CStr(reader("NOMBRE")), CStr(reader("TIPO"))))
+					' CStr throws on DBNull, so one row with a null IDENTIFICACION, NOMBRE or TIPO
+					' aborts the whole list; the reader is closed either way.
+					list.Add(New TerceroBE(CInt(reader("ID_TERCERO")), CStr(reader("IDENTIFICACION")), CStr(reader("NOMBRE")), CStr(reader("TIPO"))))
 
-			End While
+				End While
 
-			reader.Close()
+			End Using
 
 			Return list
 
@@ -57,21 +57,22 @@ Public Class PersonsDao
 			' empty.
 			command.Parameters("@IDENTIFICACION").Value = If(identificacion, String.Empty)
 
-			Dim reader As SqlCeDataReader = command.ExecuteReader()
+			Using reader As SqlCeDataReader = command.ExecuteReader()
 
-			' Only the first matching row is returned; duplicate identificacion values are not
-			' detected. Returns Nothing when no row matches.
-			If reader.Read Then
+				' Only the first matching row is returned; duplicate identificacion values are not
+				' detected. Returns Nothing when no row matches.
+				If reader.Read Then
 
-				Dim tercero As TerceroBE = New TerceroBE(CInt(reader("ID_TERCERO")), CStr(reader("IDENTIFICACION")), CStr(reader("NOMBRE")), CStr(reader("TIPO")))
+					Dim tercero As TerceroBE = New TerceroBE(CInt(reader("ID_TERCERO")), CStr(reader("IDENTIFICACION")), CStr(reader("NOMBRE")), CStr(reader("TIPO")))
 
-				reader.Close()
+					reader.Close()
 
-				Return tercero
-			Else
-				reader.Close()
-				Return Nothing
-			End If
+					Return tercero
+				Else
+					reader.Close()
+					Return Nothing
+				End If
+			End Using
 
 
 		Catch e As Exception

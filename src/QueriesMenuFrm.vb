@@ -168,13 +168,13 @@ Public Class QueriesMenuFrm
     Private Sub BtnQueryItem_Click(sender As System.Object, e As System.EventArgs) Handles BtnQueryItem.Click
         FrmConsultaReferencias_Action()
     End Sub
-    Private Sub BtnQueryItem_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles BtnQueryLocation.KeyUp
+    Private Sub BtnQueryItem_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles BtnQueryItem.KeyUp
         If e.KeyCode = Keys.Enter Then
             FrmConsultaReferencias_Action()
             Exit Sub
         End If
     End Sub
-    Private Sub BtnReferencia_LostFocus(sender As Object, e As System.EventArgs) Handles BtnQueryLocation.GotFocus, BtnQueryLocation.LostFocus
+    Private Sub BtnReferencia_LostFocus(sender As Object, e As System.EventArgs) Handles BtnQueryItem.GotFocus, BtnQueryItem.LostFocus
         BtnQueryItem.Invalidate()
     End Sub
 
@@ -190,7 +190,7 @@ Public Class QueriesMenuFrm
             Exit Sub
         End If
     End Sub
-    Private Sub BtnQueryLpn_LostFocus(sender As Object, e As System.EventArgs) Handles BtnQueryLocation.LostFocus, BtnQueryLpn.GotFocus
+    Private Sub BtnQueryLpn_LostFocus(sender As Object, e As System.EventArgs) Handles BtnQueryLpn.GotFocus, BtnQueryLpn.LostFocus
         BtnQueryLpn.Invalidate()
     End Sub
 

@@ -40,7 +40,8 @@ Public Class ServiceApplication
         End If
 
         ' The key is opened again writable here, whether it was found or just created, before any
-        ' value is read.
+        ' value is read; the first handle is closed.
+        registro.Close()
         registro = Registry.CurrentUser.OpenSubKey("SOFTWARE\\DalvoDex", True)
         ' GetValue falls back to the given default when a value is absent. A fresh key therefore
         ' gives: no proxy use, the default host and port 8080, empty credentials, and online mode.

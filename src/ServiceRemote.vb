@@ -22,15 +22,17 @@ Public Class ServiceRemote
     End Function
 
     Public Sub Synchronize()
+        ' Both lists are fetched before the files are touched, so a failed fetch keeps them as
+        ' they were.
+        Dim cities As List(Of VmtnCitiesViewSDO) = Me.RESTClient.GetCitiesList
+        Dim branches As List(Of VmtnBranchesViewSDO) = Me.RESTClient.GetBranchesList
         Dim filePathCities As String = _Definitions.CurrentDirectory & My.Resources.TmtCitiesFile
-        ' Both files are deleted before any fetch. A failed fetch leaves them missing or only
-        ' partly written.
         If File.Exists(filePathCities) Then File.Delete(filePathCities)
         Dim filePathBranches As String = _Definitions.CurrentDirectory & My.Resources.TmtOwnerDepotsFile
         If File.Exists(filePathBranches) Then File.Delete(filePathBranches)
 
         Using writer As StreamWriter = File.CreateText(filePathCities)
-            For Each city As VmtnCitiesViewSDO In Me.RESTClient.GetCitiesList
+            For Each city As VmtnCitiesViewSDO In cities
                 ' Writes one line per city, for example "12;North".
                 writer.WriteLine(city.CIT_ID & ";" & city.CIT_NAME)
             Next
@@ -38,7 +40,7 @@ Public Class ServiceRemote
         End Using
 
         Using writer As StreamWriter = File.CreateText(filePathBranches)
-            For Each branche As VmtnBranchesViewSDO In Me.RESTClient.GetBranchesList
+            For Each branche As VmtnBranchesViewSDO In branches
                 ' Field order city id, name, branch id, e.g. "12;Main;7". TmtnBranchesGetListLocal
                 ' reads the fields back in this order.
                 writer.WriteLine(branche.BRC_CITY_ID & ";" & branche.BRC_NAME & ";" & branche.BRC_ID)

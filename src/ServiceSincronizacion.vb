@@ -20,9 +20,6 @@ Public Class ServiceSincronizacion
 
     Sub sincronizarTerceros(ByVal data() As VmtnPersonsViewSDO)
         Debug.WriteLine("Start sincronizacion")
-        ' Runs on its own connection outside the transaction and before the Nothing check. A
-        ' Nothing list or a failed insert leaves the table empty.
-        eliminarTerceros()
         Dim t As SqlCeTransaction = Nothing
         Try
             '' all-or-nothing. cualquier falla aborta la transaccion.
@@ -30,6 +27,8 @@ Public Class ServiceSincronizacion
                 Using cn As New SqlCeConnection(_Definitions.SqlCEDataSource)
                     cn.Open()
                     t = cn.BeginTransaction
+                    ' The old rows go inside the same transaction, so a failed insert keeps them.
+                    terceroDao.DeleteAll(cn, t)
                     For Each row As Object In data
                         Dim dataRow As VmtnPersonsViewSDO = CType(row, VmtnPersonsViewSDO)
                         Debug.WriteLine(dataRow.PER_ID & ", " & dataRow.PER_UID & " -> " & dataRow.PER_NAME)
@@ -38,7 +37,7 @@ Public Class ServiceSincronizacion
                     t.Commit()
                 End Using
             Else
-                ' Shown only for Nothing; an empty array commits an empty transaction.
+                ' Shown only for Nothing; an empty array commits and leaves the table empty.
                 MsgBox("No hay terceros para sincronizar")
             End If
             Debug.WriteLine("End sincronizacion")

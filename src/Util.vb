@@ -69,7 +69,7 @@ Public Class Util
 #Region "Fechas"
     Public Shared Function ValidarFecha(ByVal Dia As Integer, ByVal Mes As Integer, ByVal Anio As Integer) As Boolean
         Try
-            If Dia <= Date.DaysInMonth(Anio, Mes) Then Return True Else Return False
+            If Dia >= 1 And Dia <= Date.DaysInMonth(Anio, Mes) Then Return True Else Return False
         Catch ex As Exception
             Return False
         End Try

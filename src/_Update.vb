@@ -20,6 +20,11 @@ Module _Update
             ProgressBarParcial.Maximum = o.size / 1000
             Dim fileUrl As String = Url + o.nombre
             Dim request As WebRequest = WebRequest.Create(fileUrl)
+            If _Definitions.UseProxy Then
+                request.Proxy = _Definitions.WebProxy
+            Else
+                request.Proxy = Nothing
+            End If
 
             Using response As WebResponse = request.GetResponse()
                 Using dataStream As Stream = response.GetResponseStream()
@@ -30,21 +35,21 @@ Module _Update
                     If File.Exists(o.path + o.nombre) Then
                         File.Delete(o.path + o.nombre)
                     End If
-                    Dim fs As New FileStream(o.path + o.nombre, FileMode.CreateNew, FileAccess.ReadWrite, FileShare.ReadWrite)
-                    Dim kilobytesDowloaded As Double
-                    While bytesRead > 0
+                    Using fs As New FileStream(o.path + o.nombre, FileMode.CreateNew, FileAccess.ReadWrite, FileShare.ReadWrite)
+                        Dim kilobytesDowloaded As Double
+                        While bytesRead > 0
 
-                        fs.Write(buffer, 0, bytesRead)
-                        bytesRead = dataStream.Read(buffer, 0, buffer.Length)
-                        kilobytesDowloaded = bytesRead / 1000
-                        If ProgressBarParcial.Value + kilobytesDowloaded <= ProgressBarParcial.Maximum Then
-                            ProgressBarParcial.Value += kilobytesDowloaded
-                        End If
+                            fs.Write(buffer, 0, bytesRead)
+                            kilobytesDowloaded = bytesRead / 1000
+                            bytesRead = dataStream.Read(buffer, 0, buffer.Length)
+                            If ProgressBarParcial.Value + kilobytesDowloaded <= ProgressBarParcial.Maximum Then
+                                ProgressBarParcial.Value += kilobytesDowloaded
+                            End If
 
-                        label.Text = String.Format("{0}{1}Descargando {2} KB de {3} KB", o.nombre, vbCrLf, ProgressBarParcial.Value, ProgressBarParcial.Maximum)
-                        label.Refresh()
-                    End While
-                    fs.Close()
+                            label.Text = String.Format("{0}{1}Descargando {2} KB de {3} KB", o.nombre, vbCrLf, ProgressBarParcial.Value, ProgressBarParcial.Maximum)
+                            label.Refresh()
+                        End While
+                    End Using
 
 
                 End Using
@@ -82,7 +87,7 @@ Module _Update
             _size = CInt(a(3))
 
             _estado = _Update.TipoUpdate.Pendiente
-            If _atributos <= _Update.cabVersion Then
+            If New Version(_atributos) <= New Version(_Update.cabVersion) Then
                 _estado = TipoUpdate.Instalado
             End If
             If Not Directory.Exists(_path) Then
@@ -178,23 +183,23 @@ Module _Update
                     If File.Exists(pathTemp & "\" & fileInfo) Then
                         File.Delete(pathTemp & "\" & fileInfo)
                     End If
-                    Dim fs As New FileStream(pathTemp & "\" & fileInfo, FileMode.CreateNew, FileAccess.ReadWrite, FileShare.ReadWrite)
+                    Using fs As New FileStream(pathTemp & "\" & fileInfo, FileMode.CreateNew, FileAccess.ReadWrite, FileShare.ReadWrite)
 
-                    While bytesRead > 0
-                        fs.Write(buffer, 0, bytesRead)
-                        bytesRead = dataStream.Read(buffer, 0, buffer.Length)
-                    End While
-                    fs.Close()
-                    Dim reader As StreamReader = File.OpenText(pathTemp & "\" & fileInfo)
-                    Dim linea As String = ""
-                    While Not reader.EndOfStream
-                        linea = reader.ReadLine()
-                        If linea.Split(";").Length > 2 Then
-                            info = New InfoUpdate(linea)
-                            Exit While
-                        End If
-                    End While
-                    reader.Close()
+                        While bytesRead > 0
+                            fs.Write(buffer, 0, bytesRead)
+                            bytesRead = dataStream.Read(buffer, 0, buffer.Length)
+                        End While
+                    End Using
+                    Using reader As StreamReader = File.OpenText(pathTemp & "\" & fileInfo)
+                        Dim linea As String = ""
+                        While Not reader.EndOfStream
+                            linea = reader.ReadLine()
+                            If linea.Split(";").Length > 3 Then
+                                info = New InfoUpdate(linea)
+                                Exit While
+                            End If
+                        End While
+                    End Using
                     Return info
                 End Using
             End Using

@@ -161,6 +161,8 @@ Public Class frmPersonal
             PbSalida.BringToFront()
             ' The panel is registered here so TimerMessages_Tick can find and expire it.
             _Definitions.HMEssages.Add(totals, _pnlMessage)
+            ' Once disposed, the panel leaves the list.
+            AddHandler _pnlMessage.Disposed, Sub() _Definitions.HMEssages.Remove(totals)
         Catch ex As Exception
             System.Diagnostics.Debug.WriteLine(ex.Message)
         End Try
@@ -173,11 +175,16 @@ Public Class frmPersonal
     Private Sub TimerMessages_Tick(sender As System.Object, e As System.EventArgs) Handles TimerMessages.Tick
         Try
             Dim Panel As Panel
-            For Each Panel In _Definitions.HMEssages.Values
+            ' A copy, because a disposed panel leaves the list.
+            For Each Panel In New ArrayList(_Definitions.HMEssages.Values)
                 ' Tag holds the creation time set in addPanelMessage. Panels are only checked on
                 ' each tick, so one stays up between timeMessagesShow and timeMessagesShow plus
                 ' the 20 s interval; if it were 10, a panel could show for up to 30 s.
                 If Now.Subtract(CDate(Panel.Tag)).TotalSeconds >= _Definitions.timeMessagesShow Then
+                    ' The icons first: disposing a PictureBox drops its image without releasing it.
+                    For Each icono As Control In Panel.Controls
+                        If TypeOf icono Is PictureBox Then CType(icono, PictureBox).Image.Dispose()
+                    Next
                     Panel.Dispose()
                 End If
             Next

@@ -115,6 +115,7 @@ Namespace Global.System.Data.SqlServerCe
     End Class
 
     Public Class SqlCeDataReader
+        Implements IDisposable
         Private ReadOnly inner As SqliteDataReader
 
         Friend Sub New(ByVal inner As SqliteDataReader)
@@ -133,6 +134,10 @@ Namespace Global.System.Data.SqlServerCe
 
         Public Sub Close()
             inner.Close()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            inner.Dispose()
         End Sub
     End Class
 

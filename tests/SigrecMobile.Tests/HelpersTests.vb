@@ -31,7 +31,7 @@ Public Class HelpersTests
     End Sub
 
     <Fact>
-    Public Sub InputBoxGivesTheTypedValueOnEnterAndTheDefaultOnCancel()
+    Public Sub InputBoxGivesTheTypedValueOnEnterAndTheDefaultOnCancelOrAnUntouchedOk()
         OnUi(Sub()
                  ctx.TscUser = New TscUsersVOSDO()
                  WhenOpen("InputBoxFrm", Sub(f)
@@ -41,6 +41,8 @@ Public Class HelpersTests
                                          End Sub)
                  Assert.Equal("escrito", New InputBoxFrm("Titulo", "Texto", "defecto").ShowDialog())
                  WhenOpen("InputBoxFrm", Sub(f) CType(f, InputBoxFrm).Cancel_Button.PerformClick())
+                 Assert.Equal("defecto", New InputBoxFrm("Titulo", "Texto", "defecto").ShowDialog())
+                 WhenOpen("InputBoxFrm", Sub(f) CType(f, InputBoxFrm).OK_Button.PerformClick())
                  Assert.Equal("defecto", New InputBoxFrm("Titulo", "Texto", "defecto").ShowDialog())
              End Sub)
     End Sub
@@ -73,5 +75,43 @@ Public Class HelpersTests
         Dim image As New Bitmap(48, 48)
         Dim button As New ImageButton(New Size(77, 60), New Point(0, 0), "Registro", True, New Font(FontFamily.GenericSansSerif, 8), image, image)
         Assert.Equal(0.9375, button.zoom)
+    End Sub
+
+    Private Shared Function Paint(ByVal button As ImageButton) As Bitmap
+        Dim shot As New Bitmap(button.Width, button.Height)
+        Using g As Graphics = Graphics.FromImage(shot)
+            Raise(button, "OnPaint", New PaintEventArgs(g, button.ClientRectangle))
+        End Using
+        Return shot
+    End Function
+
+    <Fact>
+    Public Sub ImageButtonPaintsAllOfItsNewSizeAndRepaintsAndTellsSubscribersOnPressAndRelease()
+        OnUi(Sub()
+                 Dim form As New Form()
+                 form.BackColor = Color.Blue
+                 Dim image As New Bitmap(48, 48)
+                 Dim button As New ImageButton(New Size(30, 30), New Point(0, 0), "", False, New Font(FontFamily.GenericSansSerif, 8), image, image)
+                 form.Controls.Add(button)
+                 Paint(button)
+                 button.Size = New Size(60, 60)
+                 Assert.Equal(Color.Blue.ToArgb(), Paint(button).GetPixel(50, 50).ToArgb())
+
+                 Dim paints As Integer = 0, downs As Integer = 0, ups As Integer = 0
+                 AddHandler button.Paint, Sub() paints += 1
+                 AddHandler button.MouseDown, Sub() downs += 1
+                 AddHandler button.MouseUp, Sub() ups += 1
+                 form.Show()
+                 Dim press As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+                 Raise(button, "OnMouseDown", press)
+                 PumpUntil(Function() False, 500)
+                 paints = 0
+                 Raise(button, "OnMouseUp", press)
+                 PumpUntil(Function() paints > 0, 2000)
+                 Assert.True(paints > 0)
+                 Assert.Equal(1, downs)
+                 Assert.Equal(1, ups)
+                 form.Close()
+             End Sub)
     End Sub
 End Class

@@ -38,9 +38,10 @@ Public Class LocalDatabaseTests
     End Sub
 
     <Fact>
-    Public Sub AFailedInsertRollsTheTransactionBackAndReachesTheCaller()
+    Public Sub AFailedInsertRollsBackKeepingTheOldRowsAndReachesTheCaller()
         Dim service As New ServiceSincronizacion()
+        service.sincronizarTerceros({Person(5, "Z9", "Zoe")})
         Assert.ThrowsAny(Of Exception)(Sub() service.sincronizarTerceros({Person(1, "A1", "Ana"), Person(1, "A1", "Ana otra vez")}))
-        Assert.Empty(ReadAll())
+        Assert.Equal({"Z9"}, ReadAll().Select(Function(t) t.identificacion))
     End Sub
 End Class

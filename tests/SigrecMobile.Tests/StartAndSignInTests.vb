@@ -34,7 +34,7 @@ Public Class StartAndSignInTests
     End Sub
 
     <Fact>
-    Public Sub WithNoLocalCitiesTheSignInScreenSynchronizesAndFillsItsLists()
+    Public Sub WithNoLocalCitiesTheSignInScreenSynchronizesAndFillsItsListsWhichAFailedFetchKeeps()
         OnUi(Sub()
                  File.Delete(ProgramFolder & Global.SigrecMobile.My.Resources.TmtCitiesFile)
                  File.Delete(ProgramFolder & Global.SigrecMobile.My.Resources.TmtOwnerDepotsFile)
@@ -46,6 +46,15 @@ Public Class StartAndSignInTests
                  screen.CmbCity.SelectedIndex = 1
                  Assert.Equal({"Sede Poblado"}, screen.CmbDepot.Items.Cast(Of VmtnBranchesViewSDO).Select(Function(b) b.BRC_NAME))
                  screen.Close()
+
+                 ' The service unreachable: a closed port.
+                 Dim remote As New ServiceRemote()
+                 Dim client As Object = GetType(ServiceRemote).GetField("RESTClient", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(remote)
+                 Dim service As SWMobileService.WebService = GetType(RESTClient).GetField("WebService", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(client)
+                 service.Url = "http://127.0.0.1:9/AcsControlServices/WebService.asmx"
+                 Assert.ThrowsAny(Of Net.WebException)(Sub() remote.Synchronize())
+                 Assert.Equal(3, remote.TmtCitiesGetListLocal().Count)
+                 Assert.Equal(3, remote.TmtnBranchesGetListLocal().Count)
              End Sub)
     End Sub
 

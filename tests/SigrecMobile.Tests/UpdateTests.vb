@@ -27,6 +27,17 @@ Public Class UpdateTests
         _Update.Url = New Uri(folder & "/").AbsoluteUri
         _Jobs.serviceRemote.ConsultarActualizaciones()
         Assert.Equal(_Update.TipoUpdate.Instalado, actualizacion.estado)
+
+        ' Versions are compared part by part as numbers: 1.10 is newer than 1.9.
+        Dim installed As String = _Update.cabVersion
+        _Update.cabVersion = "1.9.0.0"
+        Try
+            File.WriteAllText(Path.Combine(folder, "FileInfo.txt"), "Sigrec.CAB;1.10.0.0;\Temp\;3000")
+            _Jobs.serviceRemote.ConsultarActualizaciones()
+            Assert.Equal(_Update.TipoUpdate.Pendiente, actualizacion.estado)
+        Finally
+            _Update.cabVersion = installed
+        End Try
     End Sub
 
     <Fact>
@@ -42,13 +53,15 @@ Public Class UpdateTests
     ''' the request goes to WebProxy, here a closed port. (Mono never proxies a loopback address.)
     ''' </summary>
     <Fact>
-    Public Sub WithUseProxyTheCheckGoesThroughWebProxy()
+    Public Sub WithUseProxyTheCheckAndTheDownloadGoThroughWebProxy()
         _Update.Url = "http://repositorio.example/AcsControlServices/update/"
         _Definitions.WebProxy = New WebProxy("127.0.0.1", 9)
         Assert.Equal(WebExceptionStatus.NameResolutionFailure, Assert.ThrowsAny(Of WebException)(Function() _Update.GetInfoUpdateFtp()).Status)
         _Definitions.UseProxy = True
         Try
             Assert.Equal(WebExceptionStatus.ConnectFailure, Assert.ThrowsAny(Of WebException)(Function() _Update.GetInfoUpdateFtp()).Status)
+            Dim package As New _Update.InfoUpdate("Sigrec.CAB;9.0.0.0;\Temp\;3000")
+            Assert.Equal(WebExceptionStatus.ConnectFailure, Assert.ThrowsAny(Of WebException)(Sub() _Update.updateFile(package, New ProgressBar(), New Label())).Status)
         Finally
             _Definitions.UseProxy = False
             _Update.Url = ""
