@@ -2,7 +2,7 @@ Public Class MainMenuFrm
     Private ServiceMobile As New ServiceRemote
     Public buttons As New List(Of ImageButton)
     Public WithEvents BtnAyuda As ImageButton
-    Public WithEvents BtnVehiculos As ImageButton
+    Public WithEvents BtnRegistro As ImageButton
     Public WithEvents BtnSync As ImageButton
     Public WithEvents BtnUpdate As ImageButton
     Public WithEvents BtnConfig As ImageButton
@@ -83,13 +83,13 @@ Public Class MainMenuFrm
         ' columns). With 3 columns and a 240-pixel display width, slot 0 lands near (3.5, 31),
         ' slot 1 near (82, 31) and slot 3 near (3.5, 85.4), rounded to whole pixels by Point.
         Dim oLocation As New Point((((count Mod Me.columns) * (oWidth + oHorizontalSpace / 2)) + (oHorizontalSpace / 2 + oWidthSuperior)), (Math.Floor(count / (Me.columns)) * (oHeight + 2)) + (2 / 2) + (oHalfSuperior))
-        Me.BtnVehiculos = New ImageButton(oSize, oLocation, My.Resources.MobileLang.MainMenuFrmRecordButton, True, oTextFont, My.Resources.ProgramGroup_Enabled, My.Resources.ProgramGroup_Disabled)
+        Me.BtnRegistro = New ImageButton(oSize, oLocation, My.Resources.MobileLang.MainMenuFrmRecordButton, True, oTextFont, My.Resources.ProgramGroup_Enabled, My.Resources.ProgramGroup_Disabled)
         ' The Tag is the 1-based grid position. The arrow-key handler finds the button above or
         ' below by adding or subtracting columns from it, so tags must stay unique and in layout
         ' order.
-        Me.BtnVehiculos.Tag = 1 + (count)
-        Me.Controls.Add(Me.BtnVehiculos)
-        Me.BtnVehiculos.Parent = Me
+        Me.BtnRegistro.Tag = 1 + (count)
+        Me.Controls.Add(Me.BtnRegistro)
+        Me.BtnRegistro.Parent = Me
         count = count + 1
         'Segundo
         oLocation = New Point((((count Mod Me.columns) * (oWidth + oHorizontalSpace / 2)) + (oHorizontalSpace / 2 + oWidthSuperior)), (Math.Floor(count / (Me.columns)) * (oHeight + 2)) + (2 / 2) + (oHalfSuperior))
@@ -161,7 +161,7 @@ Public Class MainMenuFrm
         If e.KeyCode = System.Windows.Forms.Keys.Enter Then
             FrmSync_Action()
         ElseIf e.KeyCode = System.Windows.Forms.Keys.Left Then
-            BtnVehiculos.Focus()
+            BtnRegistro.Focus()
         ElseIf e.KeyCode = System.Windows.Forms.Keys.Down Then
             BtnConfig.Focus()
         End If
@@ -175,18 +175,18 @@ Public Class MainMenuFrm
 
 #End Region
 
-#Region "Botón Vehículos"
+#Region "Botón Registro"
 
-    Public Sub BtnNew_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles BtnVehiculos.GotFocus
-        BtnVehiculos.Invalidate()
+    Public Sub BtnRegistro_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles BtnRegistro.GotFocus
+        BtnRegistro.Invalidate()
     End Sub
-    Public Sub BtnNew_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles BtnVehiculos.LostFocus
-        BtnVehiculos.Invalidate()
+    Public Sub BtnRegistro_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles BtnRegistro.LostFocus
+        BtnRegistro.Invalidate()
     End Sub
-    Private Sub BtnNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnVehiculos.Click
+    Private Sub BtnRegistro_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnRegistro.Click
         FrmPersonal_Action()
     End Sub
-    Private Sub BtnNew_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles BtnVehiculos.KeyUp
+    Private Sub BtnRegistro_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles BtnRegistro.KeyUp
         If e.KeyCode = Keys.Enter Then
             FrmPersonal_Action()
         ElseIf e.KeyCode = Keys.Right Then
@@ -254,7 +254,7 @@ Public Class MainMenuFrm
     ''' <summary>
     ''' KeyPreview is on, so the form sees the arrow keys before the focused button does.
     ''' </summary>
-    Private Sub FrmIndex_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub MainMenuFrm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
         For Each myControls As Control In Controls
             If myControls.Focused Then
                 myControls.Invalidate()

@@ -31,7 +31,7 @@ Public Class QueriesMenuFrm
     End Sub
 #End Region
 
-    Private Sub FrmMenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub QueriesMenuFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim herror As Double = 3
         ' On a 240-pixel display each button is 240 / 3 - 3 = 77 wide and 80 * 0.68 - 2 = 52.4
         ' high, rounded to 52 by the Size conversion.
@@ -98,7 +98,7 @@ Public Class QueriesMenuFrm
         BackForm_Action()
     End Sub
 
-    Private Sub FrmIndex_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub QueriesMenuFrm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' KeyPreview is on, so the form sees arrow keys before the focused button does. Only the
         ' first focused control is handled.
         For Each V As Control In Controls

@@ -54,22 +54,22 @@ Public Class ServiceRemote
     ''' and a name containing ';' is cut at it.
     ''' </summary>
     Public Function TmtCitiesGetListLocal() As List(Of VmtnCitiesViewSDO)
-        Dim Historicos As New List(Of VmtnCitiesViewSDO)
+        Dim cities As New List(Of VmtnCitiesViewSDO)
         Dim filePath As String = _Definitions.CurrentDirectory & My.Resources.TmtCitiesFile
         If File.Exists(filePath) Then
             Using reader As StreamReader = File.OpenText(filePath)
                 While reader.Peek >= 0
                     Dim linea As String = reader.ReadLine
                     Dim datosLinea As String() = linea.Split(";"c)
-                    Dim permiso As New VmtnCitiesViewSDO
+                    Dim city As New VmtnCitiesViewSDO
                     ' The text is converted to Long here, so a non-numeric id throws.
-                    permiso.CIT_ID = datosLinea(0)
-                    permiso.CIT_NAME = datosLinea(1)
-                    Historicos.Add(permiso)
+                    city.CIT_ID = datosLinea(0)
+                    city.CIT_NAME = datosLinea(1)
+                    cities.Add(city)
                 End While
             End Using
         End If
-        Return Historicos
+        Return cities
     End Function
 
     ''' <summary>

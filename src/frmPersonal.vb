@@ -18,7 +18,7 @@ Public Class frmPersonal
         LblTitle.Text = My.Resources.MobileLang.frmPersonalTitle
 
     End Sub
-    Private Sub frmConfiguracion_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmPersonal_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Device.NumLookTriger(LblNumLook)
         TxtCodigo.Focus()
     End Sub
@@ -56,7 +56,7 @@ Public Class frmPersonal
             TxtCodigo.Text = ""
         End Try
     End Sub
-    Private Sub TxtPlaca_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtCodigo.KeyUp
+    Private Sub TxtCodigo_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtCodigo.KeyUp
         If e.KeyCode = Keys.Enter Then
             Verificar()
         Else

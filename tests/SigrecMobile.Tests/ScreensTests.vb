@@ -20,7 +20,7 @@ Public Class ScreensTests
     Public Sub RecordScreenShowsAnEntryThenAnExitPanelAndTheServiceMessageForAnUnknownCode()
         OnUi(Sub()
                  SignIn("portero", "5678")
-                 Raise(_frmMenu.BtnVehiculos, "OnClick", EventArgs.Empty)
+                 Raise(_frmMenu.BtnRegistro, "OnClick", EventArgs.Empty)
                  Dim screen As frmPersonal = _frmPersonal
                  Assert.Equal(Device.fecha.Day & " " & _Definitions.months(Device.fecha.Month) & " " & Device.fecha.Year, screen.lbldate.Text)
                  Assert.Equal(Date.Today, Device.fecha.Date)
