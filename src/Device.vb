@@ -165,8 +165,6 @@ Public Class Device
     Public Shared ReadOnly Property CPLDVersion() As String
         Get
             Try
-                If _CPLDVersion Is Nothing Then
-                End If
                 Return _CPLDVersion
             Catch err As Exception
                 Return nd
@@ -179,8 +177,6 @@ Public Class Device
     Public Shared ReadOnly Property KernelDate() As String
         Get
             Try
-                If _KernelDate Is Nothing Then
-                End If
                 Return _KernelDate
             Catch err As Exception
                 Return nd
@@ -192,8 +188,6 @@ Public Class Device
     Public Shared ReadOnly Property KernelVersion() As String
         Get
             Try
-                If _KernelVersion Is Nothing Then
-                End If
                 Return _KernelVersion
             Catch err As Exception
                 Return nd
@@ -205,8 +199,6 @@ Public Class Device
     Public Shared ReadOnly Property ManufacturingDate() As String
         Get
             Try
-                If _ManufacturingDate Is Nothing Then
-                End If
                 Return _ManufacturingDate
             Catch err As Exception
                 Return nd
@@ -218,8 +210,6 @@ Public Class Device
     Public Shared ReadOnly Property ModelNumber() As String
         Get
             Try
-                If _ModelNumber Is Nothing Then
-                End If
                 Return _ModelNumber
             Catch err As Exception
                 Return nd
@@ -246,8 +236,6 @@ Public Class Device
     Public Shared ReadOnly Property PartNumber() As String
         Get
             Try
-                If _PartNumber Is Nothing Then
-                End If
                 Return _PartNumber
             Catch err As Exception
                 Return nd
@@ -259,8 +247,6 @@ Public Class Device
     Public Shared ReadOnly Property SpecialPartNumber() As String
         Get
             Try
-                If _SpecialPartNumber Is Nothing Then
-                End If
                 Return _SpecialPartNumber
             Catch err As Exception
                 Return nd

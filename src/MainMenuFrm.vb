@@ -64,7 +64,7 @@ Public Class MainMenuFrm
         Dim oHorizontalSpace As Double = 3
         ' With 3 columns and a 240-pixel display width this gives 240 / 3 - 3 = 77 pixels per
         ' button.
-        Dim oWidth As Double = ((Device.widthDisplay / Me.columns) - oHorizontalSpace - 0)
+        Dim oWidth As Double = ((Device.widthDisplay / Me.columns) - oHorizontalSpace)
         ' Height is 68% of the column width minus 2, so 80 * 0.68 - 2 = 52.4 for the same example.
         Dim oHeight As Double = ((Device.widthDisplay / Me.columns) * 0.68 - 2)
         Dim oTextFont As Font

@@ -152,7 +152,6 @@ Public Class QueriesMenuFrm
     Private Sub BtnQueryLocation_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles BtnQueryLocation.KeyUp
         If e.KeyCode = Keys.Enter Then
             FrmQueryLocation_Action()
-            Exit Sub
         End If
     End Sub
     ''' <summary>
@@ -171,7 +170,6 @@ Public Class QueriesMenuFrm
     Private Sub BtnQueryItem_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles BtnQueryItem.KeyUp
         If e.KeyCode = Keys.Enter Then
             FrmConsultaReferencias_Action()
-            Exit Sub
         End If
     End Sub
     Private Sub BtnReferencia_LostFocus(sender As Object, e As System.EventArgs) Handles BtnQueryItem.GotFocus, BtnQueryItem.LostFocus
@@ -187,7 +185,6 @@ Public Class QueriesMenuFrm
     Private Sub BtnQueryLpn_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles BtnQueryLpn.KeyUp
         If e.KeyCode = Keys.Enter Then
             FrmConsultaLPN_Action()
-            Exit Sub
         End If
     End Sub
     Private Sub BtnQueryLpn_LostFocus(sender As Object, e As System.EventArgs) Handles BtnQueryLpn.GotFocus, BtnQueryLpn.LostFocus

@@ -64,8 +64,7 @@ Public Class RESTClient
 
     Public Function CreateRecord(ByVal Code As String, ByVal BranchId As Long, ByVal Username As String) As String
         Try
-            Dim result As String = WebService.createRecord(Code, BranchId, Username)
-            Return result
+            Return WebService.createRecord(Code, BranchId, Username)
         Catch ex As Exception
             Debug.WriteLine("Excepcion en 'RESTClient.CreateRecord'" & vbCrLf & ex.Message)
             Throw ex
@@ -77,8 +76,7 @@ Public Class RESTClient
     ''' </summary>
     Public Function Login(ByVal Username As String, ByVal Password As String, ByVal BranchId As Long, ByVal TerminalUid As String, ByVal AppVersion As String) As DateTime
         Try
-            Dim result As DateTime = WebService.login(Username, Password, BranchId, TerminalUid, AppVersion)
-            Return result
+            Return WebService.login(Username, Password, BranchId, TerminalUid, AppVersion)
         Catch ex As Exception
             Debug.WriteLine("Excepcion en 'RESTClient.Login'" & vbCrLf & ex.Message)
             Throw ex

@@ -89,12 +89,8 @@ Public Class ServiceApplication
             If (c.Focused) Then
                 If c.GetType.Name = "ComboBox" Or c.GetType.Name = "DateTimePicker" Then
                     If e.KeyCode = Keys.Enter Then
-                        ' Both branches flip the flag, so every Enter toggles it.
-                        If (openControl) Then
-                            openControl = Not openControl
-                        Else
-                            openControl = Not openControl
-                        End If
+                        ' Every Enter toggles the flag.
+                        openControl = Not openControl
                     End If
                 End If
                 If e.KeyCode = Keys.Up And Not openControl And Not c.GetType.Name = "DataGrid" Then

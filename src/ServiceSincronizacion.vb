@@ -29,10 +29,9 @@ Public Class ServiceSincronizacion
                     t = cn.BeginTransaction
                     ' The old rows go inside the same transaction, so a failed insert keeps them.
                     terceroDao.DeleteAll(cn, t)
-                    For Each row As Object In data
-                        Dim dataRow As VmtnPersonsViewSDO = CType(row, VmtnPersonsViewSDO)
+                    For Each dataRow As VmtnPersonsViewSDO In data
                         Debug.WriteLine(dataRow.PER_ID & ", " & dataRow.PER_UID & " -> " & dataRow.PER_NAME)
-                        terceroDao.Create(CType(row, VmtnPersonsViewSDO), cn, t)
+                        terceroDao.Create(dataRow, cn, t)
                     Next
                     t.Commit()
                 End Using
@@ -69,7 +68,6 @@ Public Class ServiceSincronizacion
 
     Function createRecord(ByVal pCode As String, ByVal BranchId As Long, ByVal pUserName As String) As String
         Try
-            Dim numIntentos As Integer = 0
             Return Me.RESTClient.CreateRecord(pCode, BranchId, pUserName)
         Catch ex As Exception
             Throw ex

@@ -3,7 +3,6 @@ Public Class SyncFrm
   Public Sub New()
     InitializeComponent()
     SetResources()
-    Exit Sub
   End Sub
   Private serviceRemote As ServiceRemote
   Private ServiceLocal As ServiceLocal
@@ -34,11 +33,9 @@ Public Class SyncFrm
      _Definitions._frmMenu.Enabled = True
      _Definitions._frmMenu.BringToFront()
     GC.Collect()
-    Exit Sub
   End Sub
   Private Sub MIAtras_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MIBackForm.Click    
     BackForm_Action()
-    Exit Sub
   End Sub
 
   Private Sub BtnSincronizar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSincronizar.Click
@@ -75,7 +72,6 @@ Public Class SyncFrm
         End If
       End If
       MessageBox.Show("Sincronizacion Finalizada")
-      Exit Sub
     Catch ex As Exception
       Excepciones.Show("Sincronizacion.Proceso: " & ex.Message(), 0, MessageBoxIcon.Asterisk)
     Finally

@@ -2,7 +2,6 @@ Imports System.IO
 Imports SigrecMobile._Update
 Imports System.Windows.Forms
 Imports System.Collections.Generic
-Imports System.Windows.Forms.ContainerControl
 
 
 Public Class UpdateFrm
@@ -78,9 +77,6 @@ Public Class UpdateFrm
 
     Private Sub InstalarActualizacion()
         Try
-            Dim infoList As New List(Of InfoUpdate)
-            Dim updateError As Boolean = False
-
             If actualizacion Is Nothing Then Exit Sub
 
             If Not actualizacion.estado = TipoUpdate.Pendiente Then
@@ -106,9 +102,6 @@ Public Class UpdateFrm
 
             'Refresh para que se cargue en el form
             Refresh()
-
-            'guardando la info de la actualizacion
-            infoList.Add(actualizacion)
 
             Try
                 'validando que existan 2 archivos del update

@@ -38,7 +38,6 @@ Public Class frmPersonal
     Private Sub Verificar()
         Try
             Cursor.Current = Cursors.WaitCursor
-            Dim placa As String = TxtCodigo.Text.Trim
             ' tipoMovimiento is not sent, so entry or exit comes only from the first field of the
             ' reply.
             Dim resvalidation As String = service.createRecord(TxtCodigo.Text.Trim, _Definitions.ctx.TmtBranches.BRC_ID, _Definitions.ctx.TscUser.UsrName)
@@ -59,7 +58,6 @@ Public Class frmPersonal
     Private Sub TxtCodigo_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtCodigo.KeyUp
         If e.KeyCode = Keys.Enter Then
             Verificar()
-        Else
         End If
     End Sub
 
