@@ -8,9 +8,8 @@ Public Class ImageButton
     Inherits Control
 
     ''' <summary>
-    ''' Values 0 to 8 match the Case numbers used for ImageAlign and the text alignment. ImageAlign
-    ''' takes an Int16, so this enum is not enforced; a value outside 0 to 8 leaves the position at
-    ''' 0,0.
+    ''' The positions of the image (ImageAlign) and of the text. ImageAlign takes an Int16, so this
+    ''' enum is not enforced; a value outside 0 to 8 leaves the position at 0,0.
     ''' </summary>
     Public Enum Align
         TopLeft
@@ -38,10 +37,10 @@ Public Class ImageButton
     Private _M_bmpOffscreen As Bitmap
     Private _Caption As String
     ''' <summary>
-    ''' Defaults: image TopCenter (1), text BottomCenter (7).
+    ''' Defaults: image TopCenter, text BottomCenter.
     ''' </summary>
-    Private _ImageAlign As Int16 = 1
-    Private _TextAlign As Int16 = 7
+    Private _ImageAlign As Int16 = Align.TopCenter
+    Private _TextAlign As Int16 = Align.BottomCenter
     Public f As Font = New Font(FontFamily.GenericSansSerif, 8, FontStyle.Bold)
     Private _Border As Boolean = False
 
@@ -121,32 +120,32 @@ Public Class ImageButton
                     ' definimos la ubicacion de la imagen dentro del button de acuerdo a
                     ' la propiedad AlignImage del objeto
                     Select Case Me._ImageAlign
-                        Case 0 'TopLeft
+                        Case Align.TopLeft
                             x = 0 + msgX
                             y = 0 + msgY
-                        Case 1 'TopCenter
+                        Case Align.TopCenter
                             ' Example: width 60, image 48, zoom 0.75 gives (60-36)/2 = 12.
                             x = (Me.Width - imageToPaint.Width * Me.zoom) / 2
                             y = 0 + msgY
-                        Case 2 'TopRight
+                        Case Align.TopRight
                             x = Me.Width - (imageToPaint.Width * Me.zoom) - msgX
                             y = 0 + msgY
-                        Case 3 'MiddleLef
+                        Case Align.MiddleLeft
                             x = 0 + msgX
                             y = (Me.Height - imageToPaint.Height * Me.zoom) / 2
-                        Case 4 'MiddleCenter
+                        Case Align.MiddleCenter
                             x = (Me.Width - imageToPaint.Width * Me.zoom) / 2
                             y = (Me.Height - imageToPaint.Height * Me.zoom) / 2
-                        Case 5 'MiddleRight
+                        Case Align.MiddleRight
                             x = Me.Width - (imageToPaint.Width * Me.zoom) - msgX
                             y = (Me.Height - imageToPaint.Height * Me.zoom) / 2
-                        Case 6 'BottomLeft
+                        Case Align.BottomLeft
                             x = 0 + msgX
                             y = Me.Height - imageToPaint.Height * Me.zoom - msgY
-                        Case 7 'BottomCenter
+                        Case Align.BottomCenter
                             x = (Me.Width - imageToPaint.Width * zoom) / 2
                             y = Me.Height - imageToPaint.Height * Me.zoom - msgY
-                        Case 8 'BottomRight
+                        Case Align.BottomRight
                             x = Me.Width - (imageToPaint.Width * Me.zoom) - msgX
                             y = Me.Height - imageToPaint.Height * Me.zoom - msgY
                     End Select
@@ -193,34 +192,34 @@ Public Class ImageButton
                     Dim y As Integer
 
                     Select Case _TextAlign
-                        Case 0 'TopLeft
+                        Case Align.TopLeft
                             x = 0 + msgX
                             y = 0 + msgY
-                        Case 1 'TopCenter
+                        Case Align.TopCenter
                             ' The division yields a Double that is rounded to Integer on
                             ' assignment, with halves going to the even value: (61-20)/2 = 20.5
                             ' becomes 20.
                             x = (Me.Width - msgWidth) / 2
                             y = 0 + msgY
-                        Case 2 'TopRight
+                        Case Align.TopRight
                             x = Me.Width - msgWidth - msgX
                             y = 0 + msgY
-                        Case 3 'MiddleLeft
+                        Case Align.MiddleLeft
                             x = 0 + msgX
                             y = (Me.Height - msgHeight) / 2
-                        Case 4 'MiddleCenter
+                        Case Align.MiddleCenter
                             x = (Me.Width - msgWidth) / 2
                             y = (Me.Height - msgHeight) / 2
-                        Case 5 'MiddleRight
+                        Case Align.MiddleRight
                             x = Me.Width - msgWidth - msgX
                             y = (Me.Height - msgHeight) / 2
-                        Case 6 'BottomLeft
+                        Case Align.BottomLeft
                             x = 0 + msgX
                             y = Me.Height - msgHeight - msgY
-                        Case 7 'BottomCenter
+                        Case Align.BottomCenter
                             x = (Me.Width - msgWidth) / 2
                             y = Me.Height - msgHeight - msgY
-                        Case 8 'BottomRight
+                        Case Align.BottomRight
                             x = Me.Width - msgWidth - msgX
                             y = Me.Height - msgHeight - msgY
                     End Select
