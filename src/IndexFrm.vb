@@ -155,7 +155,7 @@ Public Class IndexFrm
     ''' KeyPreview is on: Up and Down move between the fields.
     ''' </summary>
     Private Sub IndexFrm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
-        _Jobs.serviceRemote.SelectNextControlFocusable(Me, Controls, openControl, e)
+        _Jobs.serviceApplication.SelectNextControlFocusable(Me, Controls, openControl, e)
     End Sub
 
     Private Sub TxtPassword_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtPassword.KeyDown

@@ -62,7 +62,7 @@ Public Class OptionsFrm
             registro.SetValue("ProxyUser", TxtProxyUser.Text)
             registro.SetValue("ProxyPass", TxtProxyPass.Text)
             registro.Close()
-            _Jobs.serviceRemote.InitApplication()
+            _Jobs.serviceApplication.InitApplication()
             MessageBox.Show("Configuracion guardada", My.Resources.MobileLang.AppName, MessageBoxButtons.OK, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1)
         Catch ex As Exception
             Debug.WriteLine("Excepcion en 'OptionsFrm.Save_Action'" & vbCrLf & ex.Message)

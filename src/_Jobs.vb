@@ -3,7 +3,7 @@ Imports SigrecMobile.SWMobileService
 
 
 Partial Module _Jobs
-    Public serviceRemote As ServiceApplication = New ServiceApplication()
+    Public serviceApplication As ServiceApplication = New ServiceApplication()
     Public WithEvents daemon As New Timer
     Public WithEvents updateJob As New Timer
     Dim ticks As Integer = 0
@@ -24,7 +24,7 @@ Partial Module _Jobs
     ''' </summary>
     Private Sub Update_Tick(ByVal sender As System.Object, ByVal e As EventArgs)
         updateJob.Interval = 20000
-        serviceRemote.ConsultarActualizaciones()
+        serviceApplication.ConsultarActualizaciones()
         If actualizacion IsNot Nothing AndAlso actualizacion.estado = _Update.TipoUpdate.Pendiente AndAlso ctx.TscUser IsNot Nothing AndAlso _UpdateFrm Is Nothing Then
             _UpdateFrm = New UpdateFrm()
             _UpdateFrm.Show()

@@ -12,7 +12,7 @@ Module _Main
         _Definitions.CurrentDirectory = Path.GetDirectoryName(Assembly.GetExecutingAssembly().Location)
         Device.widthDisplay = Screen.PrimaryScreen.Bounds.Width
         Try
-            _Jobs.serviceRemote.InitApplication()
+            _Jobs.serviceApplication.InitApplication()
         Catch ex As Exception
             Debug.WriteLine("Excepcion en '_Main.Main'" & vbCrLf & ex.Message)
             MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1)

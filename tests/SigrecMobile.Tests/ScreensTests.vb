@@ -98,7 +98,7 @@ Public Class ScreensTests
                      Assert.Equal(New Uri("http://127.0.0.1:" & TestHost.Port & "/"), _Definitions.WebProxy.GetProxy(New Uri("http://example.org/")))
                  Finally
                      Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\\DalvoDex", False)
-                     _Jobs.serviceRemote.InitApplication()
+                     _Jobs.serviceApplication.InitApplication()
                  End Try
              End Sub)
     End Sub

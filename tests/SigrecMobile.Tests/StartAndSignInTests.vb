@@ -17,7 +17,7 @@ Public Class StartAndSignInTests
     Public Sub InitApplicationReadsTheDatabaseAndRegistryDefaultsAndStopsWithoutSigrecSdf()
         OnUi(Sub()
                  Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\\DalvoDex", False)
-                 _Jobs.serviceRemote.InitApplication()
+                 _Jobs.serviceApplication.InitApplication()
                  Assert.Equal("Data Source = " & ProgramFolder & "\sigrec.sdf; Password = 'YOUR_DB_PASSWORD'", _Definitions.SqlCEDataSource)
                  Assert.False(_Definitions.UseProxy)
                  Assert.Equal("203.0.113.200", _Definitions.ProxyUrl)
@@ -26,7 +26,7 @@ Public Class StartAndSignInTests
 
                  _Definitions.CurrentDirectory = Directory.CreateDirectory(Path.Combine(ProgramFolder, "empty")).FullName
                  Try
-                     Assert.Equal("No se detecto base de datos local", Assert.ThrowsAny(Of Exception)(Sub() _Jobs.serviceRemote.InitApplication()).Message)
+                     Assert.Equal("No se detecto base de datos local", Assert.ThrowsAny(Of Exception)(Sub() _Jobs.serviceApplication.InitApplication()).Message)
                  Finally
                      _Definitions.CurrentDirectory = ProgramFolder
                  End Try

@@ -30,7 +30,7 @@ Module TestHost
         MakeDatabase(Path.Combine(ProgramFolder, "sigrec.sdf"))
         _Definitions.CurrentDirectory = ProgramFolder
         Device.widthDisplay = 240
-        OnUi(Sub() _Jobs.serviceRemote.InitApplication())
+        OnUi(Sub() _Jobs.serviceApplication.InitApplication())
         Call New ServiceRemote().Synchronize()
     End Sub
 

@@ -15,7 +15,7 @@ Public Class UpdateTests
 
     <Fact>
     Public Sub ANewerVersionIsPendingAndTheProgramsOwnIsInstalled()
-        _Jobs.serviceRemote.ConsultarActualizaciones()
+        _Jobs.serviceApplication.ConsultarActualizaciones()
         Assert.Equal("http://127.0.0.1:" & TestHost.Port & "/AcsControlServices/update/", _Update.Url)
         Assert.Equal(_Update.TipoUpdate.Pendiente, actualizacion.estado)
         Assert.Equal("Sigrec.CAB", actualizacion.nombre)
@@ -25,7 +25,7 @@ Public Class UpdateTests
         Dim folder As String = Directory.CreateDirectory(Path.Combine(ProgramFolder, "same-version")).FullName
         File.WriteAllText(Path.Combine(folder, "FileInfo.txt"), "Sigrec.CAB;" & _Update.cabVersion & ";\Temp\;3000")
         _Update.Url = New Uri(folder & "/").AbsoluteUri
-        _Jobs.serviceRemote.ConsultarActualizaciones()
+        _Jobs.serviceApplication.ConsultarActualizaciones()
         Assert.Equal(_Update.TipoUpdate.Instalado, actualizacion.estado)
 
         ' Versions are compared part by part as numbers: 1.10 is newer than 1.9.
@@ -33,7 +33,7 @@ Public Class UpdateTests
         _Update.cabVersion = "1.9.0.0"
         Try
             File.WriteAllText(Path.Combine(folder, "FileInfo.txt"), "Sigrec.CAB;1.10.0.0;\Temp\;3000")
-            _Jobs.serviceRemote.ConsultarActualizaciones()
+            _Jobs.serviceApplication.ConsultarActualizaciones()
             Assert.Equal(_Update.TipoUpdate.Pendiente, actualizacion.estado)
         Finally
             _Update.cabVersion = installed
@@ -42,7 +42,7 @@ Public Class UpdateTests
 
     <Fact>
     Public Sub UpdateFileDownloadsThePackageWholeIntoItsPath()
-        _Jobs.serviceRemote.ConsultarActualizaciones()
+        _Jobs.serviceApplication.ConsultarActualizaciones()
         File.Delete("/Temp/Sigrec.CAB")
         _Update.updateFile(actualizacion, New ProgressBar(), New Label())
         Assert.Equal(File.ReadAllBytes(ServedPackage), File.ReadAllBytes("/Temp/Sigrec.CAB"))
